@@ -1,0 +1,153 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the forms on one UI thread, resets the databases, and closes the message boxes and
+''' dialogs that the code shows, recording the message boxes' text.
+''' </summary>
+Public Module TestHelper
+    Private ReadOnly jobs As New BlockingCollection(Of Action)
+    Private ui_thread As Thread
+    Private WithEvents dialog_timer As System.Windows.Forms.Timer
+
+    ''' <summary>The text of every message box shown since the last reset.</summary>
+    Public Messages As New List(Of String)
+    ''' <summary>How the next message boxes are answered.</summary>
+    Public MessageAnswer As DialogResult = DialogResult.OK
+    ''' <summary>What to do with a modal dialog when it opens, by its form type.</summary>
+    Public DialogActions As New Dictionary(Of Type, Action(Of Form))
+
+    Public ReadOnly Property RepoRoot As String
+        Get
+            Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
+            Do Until IO.File.Exists(IO.Path.Combine(folder, "db", "callerex.sql"))
+                folder = IO.Path.GetDirectoryName(folder.TrimEnd(IO.Path.DirectorySeparatorChar))
+            Loop
+            Return folder
+        End Get
+    End Property
+
+    ''' <summary>Runs action on the UI thread and waits for it; its exception is thrown here.</summary>
+    Public Sub OnUi(ByVal action As Action)
+        If ui_thread Is Nothing Then
+            ui_thread = New Thread(AddressOf ui_loop)
+            ui_thread.SetApartmentState(ApartmentState.STA)
+            ui_thread.IsBackground = True
+            ui_thread.Start()
+        End If
+        Dim failure As Exception = Nothing
+        Using finished As New ManualResetEventSlim
+            jobs.Add(Sub()
+                         Try
+                             action()
+                             Application.DoEvents()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             finished.Set()
+                         End Try
+                     End Sub)
+            finished.Wait()
+        End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    Private Sub ui_loop()
+        dialog_timer = New System.Windows.Forms.Timer With {.Interval = 100}
+        dialog_timer.Start()
+        For Each job In jobs.GetConsumingEnumerable()
+            job()
+        Next
+    End Sub
+
+    Private Sub dialog_timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles dialog_timer.Tick
+        For Each open_form As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not open_form.Visible Then Continue For
+            If open_form.GetType().Name = "MessageBoxForm" Then
+                Dim text_field As FieldInfo = open_form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(CStr(text_field.GetValue(open_form)))
+                open_form.DialogResult = MessageAnswer
+            ElseIf open_form.Modal AndAlso DialogActions.ContainsKey(open_form.GetType()) Then
+                Dim handle As Action(Of Form) = DialogActions(open_form.GetType())
+                DialogActions.Remove(open_form.GetType())
+                handle(open_form)
+            End If
+        Next
+    End Sub
+
+    Public Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return DirectCast(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    Public Sub Click(ByVal parent As Control, ByVal name As String)
+        Find(Of Button)(parent, name).PerformClick()
+    End Sub
+
+    ''' <summary>Runs a command line and fails when it fails.</summary>
+    Public Sub Shell(ByVal command As String)
+        Dim info As New Diagnostics.ProcessStartInfo("bash", "-c """ & command & """") With {.UseShellExecute = False}
+        Using process As Diagnostics.Process = Diagnostics.Process.Start(info)
+            process.WaitForExit()
+            If process.ExitCode <> 0 Then Throw New Exception("failed: " & command)
+        End Using
+    End Sub
+
+    Public Sub Sql(ByVal text As String)
+        Shell("mysql callerex -e \""" & text & "\""")
+    End Sub
+
+    ''' <summary>Reloads the MariaDB script and a new settings file, then connects as Sub Main does.</summary>
+    Public Sub ResetData()
+        Shell("mysql < '" & IO.Path.Combine(RepoRoot, "db", "callerex.sql") & "'")
+        var_path_config = IO.Path.Combine(IO.Path.GetTempPath(), "callerex-test.db")
+        IO.File.Delete(var_path_config)
+        Shell("sqlite3 '" & var_path_config & "' < '" & IO.Path.Combine(RepoRoot, "db", "callerex_config.sql") & "'")
+        connect_database()
+        Messages.Clear()
+        DialogActions.Clear()
+        MessageAnswer = DialogResult.OK
+    End Sub
+
+    ''' <summary>Signs in through the sign-in form; true when it accepted the pair.</summary>
+    Public Function SignIn(ByVal nama As String, ByVal password As String) As Boolean
+        Dim accepted As Boolean
+        OnUi(Sub()
+                 Using login As New main_login_form
+                     login.Show()
+                     Find(Of TextBox)(login, "txtNama").Text = nama
+                     Find(Of TextBox)(login, "txtPassword").Text = password
+                     Click(login, "btnLogin")
+                     accepted = login.DialogResult = DialogResult.OK
+                 End Using
+             End Sub)
+        Return accepted
+    End Function
+
+    ''' <summary>Signs the seeded user in and opens a new main window, as Sub Main does.</summary>
+    Public Function OpenMain(Optional ByVal nama As String = "admin", Optional ByVal password As String = "admin") As main_form
+        Dim main As main_form = Nothing
+        Assert.True(SignIn(nama, password))
+        OnUi(Sub()
+                 For Each child In Application.OpenForms.Cast(Of Form).ToList()
+                     child.Dispose()
+                 Next
+                 Global.Callerex.My.MyProject.Forms.main_form = Nothing
+                 main = Global.Callerex.My.MyProject.Forms.main_form
+                 main.Show()
+             End Sub)
+        Return main
+    End Function
+
+    ''' <summary>Clicks a main-window entry and returns the MDI child it opened.</summary>
+    Public Function OpenEntry(Of T As Form)(ByVal main As main_form, ByVal entry As ToolStripMenuItem) As T
+        Dim child As T = Nothing
+        OnUi(Sub()
+                 entry.PerformClick()
+                 child = main.MdiChildren.OfType(Of T).Last()
+             End Sub)
+        Return child
+    End Function
+End Module
