@@ -25,7 +25,7 @@ Public Class lokasi_browser_class
     ''' value. It adds no ORDER BY.
     ''' </summary>
     Public Sub pro_ambil_data(ByRef ref_table As DataTable, ByVal id As String, ByVal kota As String, ByVal provinsi As String, ByVal negara As String, ByVal limit As Integer, ByVal offset As Integer, ByVal order_by As String)
-        If order_by = "id" Then
+        If order_by = "Id" Then
             ' Wrapping in % gives a contains-match, and collapsing "%%" keeps empty input from
             ' doubling the wildcard: "ban" becomes "%ban%", "" becomes "%". Every "%%" in the
             ' input is collapsed too.
@@ -33,12 +33,12 @@ Public Class lokasi_browser_class
             kota = "%"
             provinsi = "%"
             negara = "%"
-        ElseIf order_by = "kota" Then
+        ElseIf order_by = "Kota" Then
             id = "%"
             kota = Replace("%" & kota & "%", "%%", "%")
             provinsi = "%"
             negara = "%"
-        ElseIf order_by = "provinsi" Then
+        ElseIf order_by = "Provinsi" Then
             id = "%"
             kota = "%"
             provinsi = Replace("%" & provinsi & "%", "%%", "%")
@@ -70,17 +70,17 @@ Public Class lokasi_browser_class
     ''' This filter block must match pro_ambil_data so the total agrees with the pages.
     ''' </summary>
     Public Function pro_hitung_total_data(ByVal id As String, ByVal kota As String, ByVal provinsi As String, ByVal negara As String, ByVal order_by As String) As Object
-        If order_by = "id" Then
+        If order_by = "Id" Then
             id = Replace("%" & id & "%", "%%", "%")
             kota = "%"
             provinsi = "%"
             negara = "%"
-        ElseIf order_by = "kota" Then
+        ElseIf order_by = "Kota" Then
             id = "%"
             kota = Replace("%" & kota & "%", "%%", "%")
             provinsi = "%"
             negara = "%"
-        ElseIf order_by = "provinsi" Then
+        ElseIf order_by = "Provinsi" Then
             id = "%"
             kota = "%"
             provinsi = Replace("%" & provinsi & "%", "%%", "%")

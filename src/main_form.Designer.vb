@@ -21,6 +21,12 @@ Partial Class main_form
         Me.mnuSistem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuGantiPassword = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPrintSetup = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuLokasi = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuMaster = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCustomer = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDefect = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuMesin = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuOperator = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.tssCompany = New System.Windows.Forms.ToolStripStatusLabel()
         Me.tssUser = New System.Windows.Forms.ToolStripStatusLabel()
@@ -31,14 +37,14 @@ Partial Class main_form
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSistem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSistem, Me.mnuMaster})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(900, 24)
         '
         'mnuSistem
         '
-        Me.mnuSistem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuGantiPassword, Me.mnuPrintSetup})
+        Me.mnuSistem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuGantiPassword, Me.mnuPrintSetup, Me.mnuLokasi})
         Me.mnuSistem.Name = "mnuSistem"
         Me.mnuSistem.Tag = "CLX01"
         Me.mnuSistem.Text = "Sistem"
@@ -54,6 +60,43 @@ Partial Class main_form
         Me.mnuPrintSetup.Name = "mnuPrintSetup"
         Me.mnuPrintSetup.Tag = "CLX0102"
         Me.mnuPrintSetup.Text = "Print Setup"
+        '
+        'mnuLokasi
+        '
+        Me.mnuLokasi.Name = "mnuLokasi"
+        Me.mnuLokasi.Tag = "CLX0106"
+        Me.mnuLokasi.Text = "Lokasi"
+        '
+        'mnuMaster
+        '
+        Me.mnuMaster.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCustomer, Me.mnuDefect, Me.mnuMesin, Me.mnuOperator})
+        Me.mnuMaster.Name = "mnuMaster"
+        Me.mnuMaster.Tag = "CLX02"
+        Me.mnuMaster.Text = "Master"
+        '
+        'mnuCustomer
+        '
+        Me.mnuCustomer.Name = "mnuCustomer"
+        Me.mnuCustomer.Tag = "CLX0201"
+        Me.mnuCustomer.Text = "Customer"
+        '
+        'mnuDefect
+        '
+        Me.mnuDefect.Name = "mnuDefect"
+        Me.mnuDefect.Tag = "CLX0202"
+        Me.mnuDefect.Text = "Defect"
+        '
+        'mnuMesin
+        '
+        Me.mnuMesin.Name = "mnuMesin"
+        Me.mnuMesin.Tag = "CLX0203"
+        Me.mnuMesin.Text = "Mesin"
+        '
+        'mnuOperator
+        '
+        Me.mnuOperator.Name = "mnuOperator"
+        Me.mnuOperator.Tag = "CLX0204"
+        Me.mnuOperator.Text = "Operator"
         '
         'StatusStrip1
         '
@@ -101,6 +144,12 @@ Partial Class main_form
     Friend WithEvents mnuSistem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuGantiPassword As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPrintSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLokasi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDefect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMesin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOperator As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tssCompany As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tssUser As System.Windows.Forms.ToolStripStatusLabel

@@ -64,4 +64,24 @@ Public Class main_form
         show_child(New print_setup_form)
     End Sub
 
+    Private Sub mnuLokasi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLokasi.Click
+        show_child(New lokasi_form)
+    End Sub
+
+    Private Sub mnuCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCustomer.Click
+        show_child(New customer_form)
+    End Sub
+
+    Private Sub mnuDefect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDefect.Click
+        show_child(New defect_form)
+    End Sub
+
+    Private Sub mnuMesin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMesin.Click
+        show_child(New mesin_form)
+    End Sub
+
+    Private Sub mnuOperator_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOperator.Click
+        show_child(New operator_form)
+    End Sub
+
 End Class

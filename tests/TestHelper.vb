@@ -39,19 +39,18 @@ Public Module TestHelper
             ui_thread.Start()
         End If
         Dim failure As Exception = Nothing
-        Using finished As New ManualResetEventSlim
-            jobs.Add(Sub()
-                         Try
-                             action()
-                             Application.DoEvents()
-                         Catch ex As Exception
-                             failure = ex
-                         Finally
-                             finished.Set()
-                         End Try
-                     End Sub)
-            finished.Wait()
-        End Using
+        Dim finished As New ManualResetEventSlim
+        jobs.Add(Sub()
+                     Try
+                         action()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         finished.Set()
+                     End Try
+                 End Sub)
+        If Not finished.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("the UI thread is stuck")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -82,6 +81,58 @@ Public Module TestHelper
         Return DirectCast(parent.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>Finds a tool-strip item (a status label, a tool button or text box) by name.</summary>
+    Public Function FindItem(Of T As ToolStripItem)(ByVal parent As Control, ByVal name As String) As T
+        For Each strip In AllControls(parent).OfType(Of ToolStrip)()
+            Dim found As ToolStripItem() = strip.Items.Find(name, True)
+            If found.Length > 0 Then Return DirectCast(found(0), T)
+        Next
+        Throw New ArgumentException("no item " & name)
+    End Function
+
+    Private Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>Clicks a grid's column header, as the user does to pick the search column.</summary>
+    Public Sub ClickHeader(ByVal grid As DataGridView, ByVal header_text As String)
+        Dim column As DataGridViewColumn = grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText = header_text)
+        Dim args As New DataGridViewCellMouseEventArgs(column.Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {args})
+    End Sub
+
+    ''' <summary>In an open browser, selects the row whose cell in column holds value and picks it.</summary>
+    Public Sub PickRow(ByVal browser As Form, ByVal column As Integer, ByVal value As String)
+        Dim grid As DataGridView = Find(Of DataGridView)(browser, "dgvBrowser")
+        Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(column).Value) = value)
+        grid.CurrentCell = row.Cells(column)
+        FindItem(Of ToolStripButton)(browser, "btnAmbil").PerformClick()
+    End Sub
+
+    ''' <summary>Answers the next status filter dialog with the option named, or closes it when "".</summary>
+    Public Sub AnswerStatusFilter(ByVal option_name As String)
+        DialogActions(GetType(filter_status_form)) =
+            Sub(dialog)
+                If option_name = "" Then
+                    Click(dialog, "btnClose")
+                Else
+                    Find(Of RadioButton)(dialog, option_name).Checked = True
+                    Click(dialog, "btnOke")
+                End If
+            End Sub
+    End Sub
+
+    ''' <summary>The newest report window's report as text lines: parameters, header, rows.</summary>
+    Public Function ReportLines(ByVal main As main_form) As List(Of String)
+        Dim viewer = main.MdiChildren.OfType(Of report_form).Last().CrystalReportViewer1
+        Return DirectCast(viewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).GetLines()
+    End Function
+
+    ''' <summary>Reads a form's Friend member (an error provider, say) by name.</summary>
+    Public Function Member(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Return DirectCast(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
+    End Function
+
     Public Sub Click(ByVal parent As Control, ByVal name As String)
         Find(Of Button)(parent, name).PerformClick()
     End Sub
@@ -94,6 +145,12 @@ Public Module TestHelper
             If process.ExitCode <> 0 Then Throw New Exception("failed: " & command)
         End Using
     End Sub
+
+    Public Function Query(ByVal sql As String) As DataTable
+        Dim table As New DataTable, hasil As String = ""
+        lib_data_remote.GetExecute(sql, hasil, table)
+        Return table
+    End Function
 
     Public Sub Sql(ByVal text As String)
         Shell("mysql callerex -e \""" & text & "\""")

@@ -1,0 +1,2 @@
+Public Class report_form
+End Class
