@@ -15,7 +15,7 @@ Public Class group_transaksi_browser_class
     Private _table As New DataTable
 
     Public Sub pro_ambil_data(ByRef ref_table As DataTable, ByVal id As String, ByVal nama As String, ByVal limit As Integer, ByVal offset As Integer, ByVal order_by As String)
-        If order_by = "id" Then
+        If order_by = "Id" Then
             ' Only the field chosen by order_by filters. Wrapping gives a contains match, e.g.
             ' "AB" becomes "%AB%". An empty value collapses "%%" to "%", matching every row.
             id = Replace("%" & id & "%", "%%", "%")
@@ -39,7 +39,7 @@ Public Class group_transaksi_browser_class
     ''' Builds the same filter as pro_ambil_data so the total agrees with the pages it returns.
     ''' </summary>
     Public Function pro_hitung_total_data(ByVal id As String, ByVal nama As String, ByVal order_by As String) As Integer
-        If order_by = "id" Then
+        If order_by = "Id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else

@@ -30,8 +30,8 @@ Public Class kode_transaksi_browser_class
                               ByVal nama As String, ByVal id_group As String, ByVal limit As Integer, _
                               ByVal offset As Integer, ByVal order_by As String)
         ' Only the field named by order_by is filtered, and the other matches anything. The
-        ' comparison is case-sensitive, so only "id" selects the id field.
-        If order_by = "id" Then
+        ' comparison is case-sensitive, so only "Id", the grid's header, selects the id field.
+        If order_by = "Id" Then
             ' Wrapping in % gives a contains match. Empty input becomes "%%", which is collapsed
             ' to "%".
             id = Replace("%" & id & "%", "%%", "%")
@@ -67,7 +67,7 @@ Public Class kode_transaksi_browser_class
     End Sub
     Public Function pro_hitung_total_data(ByVal id As String, _
                               ByVal nama As String, ByVal id_group As String, ByVal order_by As String) As Integer
-        If order_by = "id" Then
+        If order_by = "Id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else

@@ -81,7 +81,7 @@ Public Class kode_transaksi_form
 
         'ambil data
         Dim source_table As New DataTable
-        lib_report.pro_ambil_data(source_table, "", "", lib_form.ret_hasil_status, lib_form.ret_hasil_group)
+        lib_report.pro_ambil_data(source_table, "", "", lib_form.ret_hasil_group, lib_form.ret_hasil_status)
         If source_table.Rows.Count <= 0 Then
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
             Exit Sub

@@ -50,7 +50,7 @@ Public Class kode_transaksi_print_class
                  "    tb_sys_trs_grp B ON A.id_group = B.id " & _
                  "WHERE     A.id LIKE '" & esc_sql(id) & "' AND " & _
                  "    A.nama LIKE '" & esc_sql(nama) & "' AND " & _
-                 "    B.nama LIKE '" & esc_sql(id_group) & "' AND " & _
+                 "    B.id LIKE '" & esc_sql(id_group) & "' AND " & _
                  "    A.active LIKE '" & esc_sql(aktif) & "' " & _
                  "ORDER BY " & _
                  "    B.id, " & _

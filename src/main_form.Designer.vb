@@ -27,6 +27,9 @@ Partial Class main_form
         Me.mnuDefect = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuMesin = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuOperator = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuLevel = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPengguna = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKodeTransaksi = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.tssCompany = New System.Windows.Forms.ToolStripStatusLabel()
         Me.tssUser = New System.Windows.Forms.ToolStripStatusLabel()
@@ -44,7 +47,7 @@ Partial Class main_form
         '
         'mnuSistem
         '
-        Me.mnuSistem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuGantiPassword, Me.mnuPrintSetup, Me.mnuLokasi})
+        Me.mnuSistem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuGantiPassword, Me.mnuPrintSetup, Me.mnuLevel, Me.mnuPengguna, Me.mnuKodeTransaksi, Me.mnuLokasi})
         Me.mnuSistem.Name = "mnuSistem"
         Me.mnuSistem.Tag = "CLX01"
         Me.mnuSistem.Text = "Sistem"
@@ -98,6 +101,24 @@ Partial Class main_form
         Me.mnuOperator.Tag = "CLX0204"
         Me.mnuOperator.Text = "Operator"
         '
+        'mnuLevel
+        '
+        Me.mnuLevel.Name = "mnuLevel"
+        Me.mnuLevel.Tag = "CLX0103"
+        Me.mnuLevel.Text = "Level"
+        '
+        'mnuPengguna
+        '
+        Me.mnuPengguna.Name = "mnuPengguna"
+        Me.mnuPengguna.Tag = "CLX0104"
+        Me.mnuPengguna.Text = "Pengguna"
+        '
+        'mnuKodeTransaksi
+        '
+        Me.mnuKodeTransaksi.Name = "mnuKodeTransaksi"
+        Me.mnuKodeTransaksi.Tag = "CLX0105"
+        Me.mnuKodeTransaksi.Text = "Kode Transaksi"
+        '
         'StatusStrip1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssCompany, Me.tssUser, Me.tssPeriode})
@@ -150,6 +171,9 @@ Partial Class main_form
     Friend WithEvents mnuDefect As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMesin As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuOperator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLevel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPengguna As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKodeTransaksi As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tssCompany As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tssUser As System.Windows.Forms.ToolStripStatusLabel

@@ -84,4 +84,16 @@ Public Class main_form
         show_child(New operator_form)
     End Sub
 
+    Private Sub mnuLevel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLevel.Click
+        show_child(New level_form)
+    End Sub
+
+    Private Sub mnuPengguna_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPengguna.Click
+        show_child(New pengguna_form)
+    End Sub
+
+    Private Sub mnuKodeTransaksi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuKodeTransaksi.Click
+        show_child(New kode_transaksi_form)
+    End Sub
+
 End Class

@@ -36,7 +36,7 @@ Public Class pengguna_browser_class
         '### deklarasi variable dan proses
 
         '### prosedur 2 : perbaiki inputan2 yg aneh
-        If order_by = "id" Then
+        If order_by = "Id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else
@@ -82,7 +82,7 @@ Public Class pengguna_browser_class
         '### deklarasi variable dan proses
 
         '### prosedur 2 : perbaiki inputan2 yg aneh
-        If order_by = "id" Then
+        If order_by = "Id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else
