@@ -30,6 +30,8 @@ Partial Class main_form
         Me.mnuLevel = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPengguna = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuKodeTransaksi = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuProduksi = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPackingList = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.tssCompany = New System.Windows.Forms.ToolStripStatusLabel()
         Me.tssUser = New System.Windows.Forms.ToolStripStatusLabel()
@@ -40,7 +42,7 @@ Partial Class main_form
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSistem, Me.mnuMaster})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSistem, Me.mnuMaster, Me.mnuProduksi})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(900, 24)
@@ -119,6 +121,19 @@ Partial Class main_form
         Me.mnuKodeTransaksi.Tag = "CLX0105"
         Me.mnuKodeTransaksi.Text = "Kode Transaksi"
         '
+        'mnuProduksi
+        '
+        Me.mnuProduksi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPackingList})
+        Me.mnuProduksi.Name = "mnuProduksi"
+        Me.mnuProduksi.Tag = "CLX03"
+        Me.mnuProduksi.Text = "Produksi"
+        '
+        'mnuPackingList
+        '
+        Me.mnuPackingList.Name = "mnuPackingList"
+        Me.mnuPackingList.Tag = "CLX0301"
+        Me.mnuPackingList.Text = "Packing List Pengeluaran"
+        '
         'StatusStrip1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssCompany, Me.tssUser, Me.tssPeriode})
@@ -145,7 +160,7 @@ Partial Class main_form
         '
         'main_form
         '
-        Me.ClientSize = New System.Drawing.Size(900, 600)
+        Me.ClientSize = New System.Drawing.Size(1260, 940)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.MenuStrip1)
         Me.IsMdiContainer = True
@@ -174,6 +189,8 @@ Partial Class main_form
     Friend WithEvents mnuLevel As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPengguna As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuKodeTransaksi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuProduksi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPackingList As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tssCompany As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tssUser As System.Windows.Forms.ToolStripStatusLabel

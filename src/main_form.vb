@@ -96,4 +96,8 @@ Public Class main_form
         show_child(New kode_transaksi_form)
     End Sub
 
+    Private Sub mnuPackingList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPackingList.Click
+        show_child(New verpacking_pengeluaran_form)
+    End Sub
+
 End Class

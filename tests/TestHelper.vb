@@ -133,6 +133,13 @@ Public Module TestHelper
         Return DirectCast(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
     End Function
 
+    ''' <summary>Types value into a grid cell and ends the edit, as the user does.</summary>
+    Public Sub EditCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer, ByVal value As Object)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        grid.Rows(row).Cells(column).Value = value
+        GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
     Public Sub Click(ByVal parent As Control, ByVal name As String)
         Find(Of Button)(parent, name).PerformClick()
     End Sub
