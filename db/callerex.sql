@@ -46,6 +46,8 @@ CREATE TABLE tb_trs_pkl_dtl (
   no_transaksi VARCHAR(20) NOT NULL, no_urut INT NOT NULL, kode_packing VARCHAR(20),
   grade_a DOUBLE, grade_b DOUBLE, grade_c DOUBLE, piece_kecil DOUBLE, contoh DOUBLE,
   join_piece VARCHAR(10), keterangan VARCHAR(100), PRIMARY KEY (no_transaksi, no_urut));
+CREATE TABLE tb_trs_vpk_trm (tanggal DATE PRIMARY KEY, dyeing DOUBLE NOT NULL, printing DOUBLE NOT NULL,
+  knitting DOUBLE NOT NULL, makloon DOUBLE NOT NULL, total DOUBLE NOT NULL, input_by VARCHAR(50), input_at DATETIME);
 
 INSERT INTO tb_sys_cpy VALUES ('01', 'PT Tekstil Nusantara');
 INSERT INTO tb_sys_cpy_brc VALUES ('01', 'Pusat');

@@ -32,6 +32,9 @@ Partial Class main_form
         Me.mnuKodeTransaksi = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuProduksi = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPackingList = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPenerimaan = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDaftarPengiriman = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuAnalisaPengiriman = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.tssCompany = New System.Windows.Forms.ToolStripStatusLabel()
         Me.tssUser = New System.Windows.Forms.ToolStripStatusLabel()
@@ -123,7 +126,7 @@ Partial Class main_form
         '
         'mnuProduksi
         '
-        Me.mnuProduksi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPackingList})
+        Me.mnuProduksi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPackingList, Me.mnuPenerimaan, Me.mnuDaftarPengiriman, Me.mnuAnalisaPengiriman})
         Me.mnuProduksi.Name = "mnuProduksi"
         Me.mnuProduksi.Tag = "CLX03"
         Me.mnuProduksi.Text = "Produksi"
@@ -133,6 +136,24 @@ Partial Class main_form
         Me.mnuPackingList.Name = "mnuPackingList"
         Me.mnuPackingList.Tag = "CLX0301"
         Me.mnuPackingList.Text = "Packing List Pengeluaran"
+        '
+        'mnuPenerimaan
+        '
+        Me.mnuPenerimaan.Name = "mnuPenerimaan"
+        Me.mnuPenerimaan.Tag = "CLX0302"
+        Me.mnuPenerimaan.Text = "Penerimaan Verpacking"
+        '
+        'mnuDaftarPengiriman
+        '
+        Me.mnuDaftarPengiriman.Name = "mnuDaftarPengiriman"
+        Me.mnuDaftarPengiriman.Tag = "CLX0303"
+        Me.mnuDaftarPengiriman.Text = "Daftar Pengiriman"
+        '
+        'mnuAnalisaPengiriman
+        '
+        Me.mnuAnalisaPengiriman.Name = "mnuAnalisaPengiriman"
+        Me.mnuAnalisaPengiriman.Tag = "CLX0304"
+        Me.mnuAnalisaPengiriman.Text = "Analisa Pengiriman"
         '
         'StatusStrip1
         '
@@ -191,6 +212,9 @@ Partial Class main_form
     Friend WithEvents mnuKodeTransaksi As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuProduksi As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPackingList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPenerimaan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDaftarPengiriman As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAnalisaPengiriman As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tssCompany As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tssUser As System.Windows.Forms.ToolStripStatusLabel

@@ -100,4 +100,16 @@ Public Class main_form
         show_child(New verpacking_pengeluaran_form)
     End Sub
 
+    Private Sub mnuPenerimaan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPenerimaan.Click
+        show_child(New verpacking_penerimaan_form)
+    End Sub
+
+    Private Sub mnuDaftarPengiriman_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDaftarPengiriman.Click
+        show_child(New daftar_pengiriman_produksi_form)
+    End Sub
+
+    Private Sub mnuAnalisaPengiriman_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAnalisaPengiriman.Click
+        show_child(New analisa_pengiriman_produksi_form)
+    End Sub
+
 End Class
