@@ -163,4 +163,32 @@ Public Class RightsTests
         Assert.Equal({({"002", "003"}), ({"002"}), ({"001", "003"})}, lists)
     End Sub
 
+    <Fact>
+    Public Sub Browsers_of_users_codes_and_groups_search_by_the_Id_column()
+        Sql("INSERT INTO tb_sys_lev_usr (id, nama, id_level) VALUES ('012', 'budi', '001'); " &
+            "INSERT INTO tb_sys_trs (id, nama, id_group) VALUES ('001', 'Masuk', '01'), ('012', 'Retur', '02')")
+        Dim main As main_form = OpenMain()
+        Dim user_form As pengguna_form = OpenEntry(Of pengguna_form)(main, main.mnuPengguna)
+        Dim code_form As kode_transaksi_form = OpenEntry(Of kode_transaksi_form)(main, main.mnuKodeTransaksi)
+        Dim found As New List(Of Integer)
+        Dim search_id As Action(Of Form) =
+            Sub(browser)
+                ClickHeader(Find(Of DataGridView)(browser, "dgvBrowser"), "Id")
+                FindItem(Of ToolStripTextBox)(browser, "txtCari").Text = "2"
+                found.Add(Find(Of DataGridView)(browser, "dgvBrowser").Rows.Count)
+                browser.Close()
+            End Sub
+
+        OnUi(Sub()
+                 DialogActions(GetType(pengguna_browser_form)) = search_id
+                 Click(user_form, "btnFind")
+                 DialogActions(GetType(kode_transaksi_browser_form)) = search_id
+                 Click(code_form, "btnFind")
+                 DialogActions(GetType(group_transaksi_browser_form)) = search_id
+                 Click(code_form, "btnGroupTransaksi")
+             End Sub)
+
+        Assert.Equal({1, 1, 1}, found)
+    End Sub
+
 End Class
