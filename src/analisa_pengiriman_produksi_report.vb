@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 Public Class analisa_pengiriman_produksi_report
     Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
 

@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 Public Class daftar_pengiriman_report
     Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
 

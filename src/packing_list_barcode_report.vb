@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 Public Class packing_list_barcode_report
     Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
 

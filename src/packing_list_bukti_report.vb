@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 Public Class packing_list_bukti_report
     Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
 
