@@ -101,11 +101,11 @@ Partial Public Class verpacking_pengeluaran_form
     Private Sub btnPanggil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPanggil.Click
         Dim frm As New packing_list_panggil_form
         frm.ShowDialog()
-        sub_show_status()
 
         ' The form is filled only when the selection dialog reports "SUKSES". The header is read
         ' from its first row.
         If frm.ret_hasil = "SUKSES" Then
+            sub_show_status()
             txtNoKirim.Text = Trim(CStr(frm.ret_table_header.Rows(0)("no_transaksi")))
             dtpTglKirim.Value = CDate(frm.ret_table_header.Rows(0)("tgl_transaksi"))
             txtNoDO.Text = Trim(CStr(frm.ret_table_header.Rows(0)("no_do")))

@@ -131,18 +131,28 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Using document As New PrintDocument
                 document.PrinterSettings.PrinterName = PrintOptions.PrinterName
                 document.PrinterSettings.Copies = CShort(Math.Max(nCopies, 1))
-                For Each paper As System.Drawing.Printing.PaperSize In document.PrinterSettings.PaperSizes
-                    If paper.RawKind = PrintOptions.PaperSize Then document.DefaultPageSettings.PaperSize = paper
-                Next
+                ' DefaultPaperSize keeps the printer's default paper; otherwise the first paper of that kind.
+                If PrintOptions.PaperSize <> CrystalDecisions.Shared.PaperSize.DefaultPaperSize Then
+                    For Each paper As System.Drawing.Printing.PaperSize In document.PrinterSettings.PaperSizes
+                        If paper.RawKind = PrintOptions.PaperSize Then
+                            document.DefaultPageSettings.PaperSize = paper
+                            Exit For
+                        End If
+                    Next
+                End If
                 document.DefaultPageSettings.Landscape = PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape
                 AddHandler document.PrintPage,
                     Sub(sender As Object, e As PrintPageEventArgs)
                         e.Graphics.PageUnit = GraphicsUnit.Point
                         Using font As New Font(FontFamily.GenericMonospace, 8)
                             Dim y As Single = 36
-                            Do While next_line < lines.Count AndAlso y < e.PageSettings.PaperSize.Height * 0.72 - 48
-                                e.Graphics.DrawString(lines(next_line), font, Brushes.Black, 36, y)
-                                y += 11
+                            Dim width As Single = e.PageSettings.PaperSize.Width * 0.72F - 72
+                            ' A line wider than the page is carried on to the next lines.
+                            Do While next_line < lines.Count
+                                Dim height As Single = Math.Max(11, e.Graphics.MeasureString(lines(next_line), font, CInt(width)).Height)
+                                If y > 36 AndAlso y + height > e.PageSettings.PaperSize.Height * 0.72 - 48 Then Exit Do
+                                e.Graphics.DrawString(lines(next_line), font, Brushes.Black, New RectangleF(36, y, width, height))
+                                y += height
                                 next_line += 1
                             Loop
                         End Using

@@ -27,6 +27,8 @@ Public Class PackingListTests
         Dim picked As Boolean
 
         OnUi(Sub()
+                 DialogActions(GetType(packing_list_panggil_form)) = Sub(dialog) dialog.Close()
+                 Click(form, "btnPanggil")
                  form.dtpTglKirim.Value = New Date(2026, 12, 1)
                  Click(form, "btnSave")
                  Assert.Equal("Nomor DO tidak boleh kosong.", form.ErrorProvider1.GetError(form.txtNoDO))
@@ -108,6 +110,9 @@ Public Class PackingListTests
             waited += 1
         Loop
         Assert.Equal(before + 1, IO.Directory.GetFiles(folder).Length)
+        Dim pdf As String = IO.Directory.GetFiles(folder).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
+        Threading.Thread.Sleep(2000)
+        Shell("pdfinfo '" & pdf & "' | grep -q '(A4)' && pdftotext '" & pdf & "' - | tr '\n' ' ' | grep -q '00001/L/26/02 | 45.5'")
     End Sub
 
     <Fact>
