@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 Public Class defect_print_report
     Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
 
@@ -28,20 +26,6 @@ Public Class defect_print_report
         Set(ByVal value As String)
             ' Do nothing
         End Set
-    End Property
-
-    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
-    Public ReadOnly Property Parameter_Perusahaan() As CrystalDecisions.Shared.IParameterField
-        Get
-            Return Me.DataDefinition.ParameterFields(0)
-        End Get
-    End Property
-
-    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
-    Public ReadOnly Property Parameter_PrintBy() As CrystalDecisions.Shared.IParameterField
-        Get
-            Return Me.DataDefinition.ParameterFields(1)
-        End Get
     End Property
 
 End Class
