@@ -1,8 +1,8 @@
 Namespace Global.libs
     Public Module date_module
-        ''' <summary>Today's date, without the time.</summary>
+        ''' <summary>The current date and time.</summary>
         Public Function NowDate() As Date
-            Return Date.Today
+            Return Date.Now
         End Function
     End Module
 End Namespace
