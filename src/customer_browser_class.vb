@@ -37,7 +37,7 @@ Public Class customer_browser_class
                       "   A.nama " & _
                       "   LIKE '" & nama & "' AND " & _
                       "   A.active = 'Y' " & _
-                      "LIMIT " & limit & " OFFSET " & offset & "", _
+                      "ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "", _
                       _hasil, _
                       ref_table)
 
@@ -67,6 +67,7 @@ Public Class customer_browser_class
                       _hasil, _
                       _table)
 
+        If _hasil <> "SUKSES" Then Return 0
         Return _table.Rows(0).Item("total_data")
 
     End Function

@@ -10,7 +10,7 @@ Public Class customer_class
     Function get_kode_baru() As String
         lib_data_remote.GetExecute("SELECT    RIGHT(id, 3) as id " _
                                             & "FROM    tb_mst_cst " _
-                                            & "WHERE    RIGHT(id, 3) REGEXP '[0-9]+' " _
+                                            & "WHERE    RIGHT(id, 3) REGEXP '^[0-9]+$' " _
                                             & "ORDER BY    RIGHT(id, 3) DESC " _
                                             & "LIMIT 1", ret_hasil, ret_table)
         If ret_table.Rows.Count > 0 Then

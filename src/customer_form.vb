@@ -87,12 +87,14 @@ Public Class customer_form
 
         ' Any result other than "SUKSES" is treated as cancelled.
         If frm_kirim_status.ret_return <> "SUKSES" Then
+            frm_kirim_status.Dispose()
             Exit Sub
         End If
 
         tbl_data = New DataTable
         ' Empty id and name select every customer, so only the status narrows the list.
         lib_report.pro_ambil_data(tbl_data, "", "", frm_kirim_status.ret_hasil_status)
+        frm_kirim_status.Dispose()
 
         If tbl_data.Rows.Count <= 0 Then
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
@@ -155,6 +157,7 @@ Public Class customer_form
                 tssUpdate.Text = "Update : " & Trim(CStr(tbl_main.Rows(0).Item("update_by"))) & " (" & Format(tbl_main.Rows(0).Item("update_at"), "dd/MM/yyyy HH:mm:ss") & ")"
             End If
         End If
+        form_cari.Dispose()
     End Sub
 
 End Class

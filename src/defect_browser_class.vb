@@ -48,7 +48,7 @@ Public Class defect_browser_class
         "   A.id LIKE '" & id & "' AND " & _
         "   A.nama LIKE '" & nama & "' AND " & _
         "   A.active = 'Y'" & _
-        " LIMIT " & limit & " OFFSET " & offset & "", _
+        " ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "", _
         _hasil, ref_table)
     End Sub
 
@@ -78,6 +78,7 @@ Public Class defect_browser_class
         "   A.active = 'Y'", _
         _hasil, _table)
 
+        If _hasil <> "SUKSES" Then Return 0
         ' COUNT returns exactly one row, and the value is converted to Integer here.
         Return _table.Rows(0)("total_data")
     End Function

@@ -16,14 +16,14 @@ Public Class defect_class
     End Function
 
     Public Function get_kode_baru() As String
-        ' Picks the highest last three characters holding a digit; the ordering compares text, not
+        ' Picks the highest last three characters made of digits; the ordering compares text, not
         ' numbers.
         main_module.lib_data_remote.GetExecute("SELECT " & _
                                                "   RIGHT(id, 3) as id " & _
                                                "FROM " & _
                                                "   tb_mst_dfc " & _
                                                "WHERE " & _
-                                               "   RIGHT(id, 3) REGEXP '[0-9]+' " & _
+                                               "   RIGHT(id, 3) REGEXP '^[0-9]+$' " & _
                                                "ORDER BY " & _
                                                "   RIGHT(id, 3) DESC LIMIT 1", ret_hasil, ret_table)
         If ret_table.Rows.Count > 0 Then

@@ -72,12 +72,14 @@ Public Class defect_form
         fm.ShowDialog()
 
         If fm.ret_return <> "SUKSES" Then
+            fm.Dispose()
             Exit Sub
         End If
 
         Dim tbl_temp As New DataTable
         ' Empty id and name filters select every row. Only the status narrows the list.
         lib_report.pro_ambil_data(tbl_temp, "", "", fm.ret_hasil_status)
+        fm.Dispose()
 
         If tbl_temp.Rows.Count > 0 Then
             Dim rpt As New defect_print_report
@@ -136,6 +138,7 @@ Public Class defect_form
                 tssUpdate.Text = "Update : " & Trim(tbl_main.Rows(0).Item("update_by")) & " (" & Format(tbl_main.Rows(0).Item("update_at"), "dd/MM/yyyy HH:mm:ss") & ")"
             End If
         End If
+        fm.Dispose()
     End Sub
 #End Region
 

@@ -32,7 +32,7 @@ Public Class group_transaksi_browser_class
          "WHERE " & _
          "   A.id LIKE '" & escape_sql(id) & "' AND " & _
          "   A.nama LIKE '" & escape_sql(nama) & "' " & _
-         "LIMIT " & limit & " OFFSET " & offset & "", _hasil, ref_table)
+         "ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "", _hasil, ref_table)
     End Sub
 
     ''' <summary>
@@ -53,6 +53,7 @@ Public Class group_transaksi_browser_class
          "WHERE " & _
          "   A.id LIKE '" & escape_sql(id) & "' AND " & _
          "   A.nama LIKE '" & escape_sql(nama) & "'", _hasil, _table)
+        If _hasil <> "SUKSES" Then Return 0
         Dim hasil As Integer = _table.Rows(0).Item("total_data")
         Return hasil
     End Function

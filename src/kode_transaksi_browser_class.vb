@@ -44,7 +44,7 @@ Public Class kode_transaksi_browser_class
         If id_group = "" Then
             id_group = "%"
         End If
-        ' order_by only picks the filter field. The query has no ORDER BY clause.
+        ' order_by only picks the filter field. Rows come in id order, so pages do not overlap.
         lib_data_remote.GetExecute("SELECT " & _
                                         "   A.nama, " & _
                                         "   A.id " & _
@@ -61,7 +61,7 @@ Public Class kode_transaksi_browser_class
                                         "   A.id_group LIKE '" & sql_escape(id_group) & "' " & _
                                         "AND " & _
                                         "   A.active = 'Y' " & _
-                                    "LIMIT " & limit & " OFFSET " & offset & "", _
+                                    "ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "", _
                                    _hasil, _
                                    ref_table)
     End Sub
@@ -96,6 +96,7 @@ Public Class kode_transaksi_browser_class
                                         "   A.active = 'Y'", _
                                    _hasil, _
                                    _table)
+        If _hasil <> "SUKSES" Then Return 0
         ' COUNT always returns exactly one row. The count also stays readable through ret_table.
         Return _table.Rows(0).Item("total_data")
     End Function

@@ -16,15 +16,15 @@ Public Class kode_transaksi_class
     End Function
 
     Function get_kode_baru() As String
-        ' The REGEXP is unanchored, so any suffix holding one digit qualifies. The sort compares
-        ' text, which matches numeric order only when all suffixes have three characters.
+        ' Only suffixes made of digits qualify. The sort compares text, which matches numeric
+        ' order only when all suffixes have three characters.
         Call lib_data_remote.GetExecute("" & _
                                 "SELECT  " & _
                                 "  RIGHT(id, 3) as id " & _
                                 "FROM  " & _
                                 "  tb_sys_trs " & _
                                 "WHERE " & _
-                                "   RIGHT(id, 3) REGEXP '[0-9]+' " & _
+                                "   RIGHT(id, 3) REGEXP '^[0-9]+$' " & _
                                 "ORDER BY  " & _
                                 "  RIGHT(id, 3) DESC " & _
                                 "LIMIT 1", _
@@ -36,8 +36,7 @@ Public Class kode_transaksi_class
                 ' 1000 and wraps to "000".
                 Return Right("000" & CInt(ret_table.Rows(0)(0)) + 1, 3)
             Catch ex As Exception
-                ' A suffix that CInt cannot read, such as one mixing letters and digits, falls
-                ' back to "001".
+                ' A suffix that CInt cannot read falls back to "001".
                 Return "001"
             End Try
         Else

@@ -77,11 +77,15 @@ Public Class kode_transaksi_form
         Dim lib_form As New kode_transaksi_print_form
         lib_form.ShowDialog()
         ' Only the "SUKSES" result continues to build the report.
-        If lib_form.ret_return <> "SUKSES" Then Exit Sub
+        If lib_form.ret_return <> "SUKSES" Then
+            lib_form.Dispose()
+            Exit Sub
+        End If
 
         'ambil data
         Dim source_table As New DataTable
         lib_report.pro_ambil_data(source_table, "", "", lib_form.ret_hasil_group, lib_form.ret_hasil_status)
+        lib_form.Dispose()
         If source_table.Rows.Count <= 0 Then
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
             Exit Sub
@@ -130,8 +134,12 @@ Public Class kode_transaksi_form
 
         Dim tf_form As New kode_transaksi_browser_form
         tf_form.ShowDialog()
-        If tf_form.ret_id = "" Then Exit Sub
+        If tf_form.ret_id = "" Then
+            tf_form.Dispose()
+            Exit Sub
+        End If
         txtKode.Text = tf_form.ret_id
+        tf_form.Dispose()
 
         lib_main.get_data(txtKode.Text)
         ' tbl_main is shared with the group lookup, which overwrites it. Every code field must be
@@ -158,6 +166,7 @@ Public Class kode_transaksi_form
             txtGroupTransaksi.Text = tf_form.ret_id
             txtGroupTransaksi_Validated(Nothing, Nothing)
         End If
+        tf_form.Dispose()
     End Sub
 
     Private Sub txtGroupTransaksi_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGroupTransaksi.Validated

@@ -55,6 +55,7 @@ Public Class kode_transaksi_print_form
             txtGroupTransaksi.Text = frm.ret_id
             Call txtGroupTransaksi_Validated(Nothing, Nothing)
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub txtGroupTransaksi_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGroupTransaksi.Validated

@@ -35,7 +35,7 @@ Public Class level_browser_class
             "WHERE " & _
             "   A.id LIKE '" & id & "' AND " & _
             "   A.nama LIKE '" & nama & "' AND " & _
-            "   A.active = 'Y' LIMIT " & limit & " OFFSET " & offset & "", _
+            "   A.active = 'Y' ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "", _
             _hasil, ref_table)
     End Sub
 
@@ -61,6 +61,7 @@ Public Class level_browser_class
             "   A.active = 'Y'", _
             _hasil, _table)
 
+        If _hasil <> "SUKSES" Then Return 0
         Return CInt(_table.Rows(0).Item("total_data"))
     End Function
 End Class

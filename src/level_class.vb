@@ -25,7 +25,7 @@ Public Class level_class
                                      "FROM " & _
                                      "   tb_sys_lev " & _
                                      "WHERE " & _
-                                     "   RIGHT(id, 3) REGEXP '[0-9]+' " & _
+                                     "   RIGHT(id, 3) REGEXP '^[0-9]+$' " & _
                                      "ORDER BY " & _
                                      "   RIGHT(id, 3) DESC " & _
                                      "LIMIT 1", ret_hasil, ret_table)
@@ -35,8 +35,7 @@ Public Class level_class
         If ret_table.Rows.Count > 0 Then
             'kode id sudah ada sebelumnya, lanjutkan auto increment
             Try
-                ' The filter keeps suffixes with any digit, so a mixed suffix makes CInt throw and
-                ' falls back to "001".
+                ' The filter keeps only suffixes made of digits, which CInt reads.
                 hasil = Right("000" & (CInt(ret_table.Rows(0).Item(0)) + 1), 3)
             Catch ex As Exception
                 'ada masalah? mulai dari awal

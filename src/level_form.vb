@@ -84,13 +84,17 @@ Public Class level_form
         Call nForm.ShowDialog()
 
         ' Any result other than "SUKSES", such as closing the filter dialog, cancels the report.
-        If nForm.ret_return <> "SUKSES" Then Exit Sub
+        If nForm.ret_return <> "SUKSES" Then
+            nForm.Dispose()
+            Exit Sub
+        End If
 
         'Buat tabel
         Dim nTable As New DataTable
 
         'Buat cetakan
         Call lib_report.pro_ambil_data(nTable, "", "", nForm.ret_hasil_status)
+        nForm.Dispose()
 
         'Tampilkan cetakan
         If nTable.Rows.Count > 0 Then
@@ -157,6 +161,7 @@ Public Class level_form
                 tssUpdate.Text = "Update : " & Trim(CStr(tbl_main.Rows(0).Item("update_by"))) & " (" & Format(tbl_main.Rows(0).Item("update_at"), "dd/MM/yyyy HH:mm:ss") & ")"
             End If
         End If
+        nForm.Dispose()
     End Sub
 
     Private Sub btnOtorisasiCabang_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOtorisasiCabang.Click
@@ -167,6 +172,7 @@ Public Class level_form
             nForm.int_id_level = txtKode.Text
             nForm.int_nama_level = txtNama.Text
             Call nForm.ShowDialog()
+            nForm.Dispose()
         End If
     End Sub
 
@@ -176,6 +182,7 @@ Public Class level_form
             nForm.int_id_level = txtKode.Text
             nForm.int_nama_level = txtNama.Text
             Call nForm.ShowDialog()
+            nForm.Dispose()
         End If
     End Sub
 End Class

@@ -22,7 +22,7 @@ Public Class lokasi_browser_class
 
     ''' <summary>
     ''' order_by only picks which column is filtered; the other three become "%" and match any
-    ''' value. It adds no ORDER BY.
+    ''' value. Rows come in id order, so pages do not overlap.
     ''' </summary>
     Public Sub pro_ambil_data(ByRef ref_table As DataTable, ByVal id As String, ByVal kota As String, ByVal provinsi As String, ByVal negara As String, ByVal limit As Integer, ByVal offset As Integer, ByVal order_by As String)
         If order_by = "Id" Then
@@ -62,7 +62,7 @@ Public Class lokasi_browser_class
                             "   A.kota LIKE '" & escape_sql(kota) & "' AND " & _
                             "   A.provinsi LIKE '" & escape_sql(provinsi) & "' AND " & _
                             "   A.negara LIKE '" & escape_sql(negara) & "'" & _
-                                            " LIMIT " & limit & " OFFSET " & offset & "", _
+                                            " ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "", _
                                             _hasil, ref_table)
     End Sub
 
@@ -102,6 +102,7 @@ Public Class lokasi_browser_class
                          "   A.provinsi LIKE '" & escape_sql(provinsi) & "' AND " & _
                          "   A.negara LIKE '" & escape_sql(negara) & "'", _
                          _hasil, _table)
+        If _hasil <> "SUKSES" Then Return 0
         ' COUNT returns one row even with no matches, so row 0 exists. The result overwrites
         ' _table, which ret_table exposes.
         Return _table.Rows(0).Item("total_data")

@@ -16,7 +16,7 @@ Public Class lokasi_class
         ' is zero-padded.
         lib_data_remote.GetExecute("SELECT    RIGHT(id, 3) as id " & _
                                    "FROM    tb_sys_loc " & _
-                                   "WHERE    RIGHT(id, 3) REGEXP '[0-9]+' " & _
+                                   "WHERE    RIGHT(id, 3) REGEXP '^[0-9]+$' " & _
                                    "ORDER BY    RIGHT(id, 3) DESC LIMIT 1", ret_hasil, ret_table)
 
         If ret_table.Rows.Count > 0 Then

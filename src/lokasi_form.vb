@@ -148,6 +148,7 @@ Public Class lokasi_form
                 tssOperation.Text = "Ubah"
             End If
         End If
+        dialog.Dispose()
     End Sub
 
 End Class

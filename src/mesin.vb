@@ -87,6 +87,7 @@ Public Class mesin_form
         Dim frm_filter_status As New filter_status_form
         frm_filter_status.ShowDialog()
         If frm_filter_status.ret_return <> "SUKSES" Then
+            frm_filter_status.Dispose()
             Exit Sub
         End If
 
@@ -94,6 +95,7 @@ Public Class mesin_form
 
         ' Empty id and name both become "%", so only the chosen status filters the list.
         lib_report.pro_ambil_data(tb1, "", "", frm_filter_status.ret_hasil_status)
+        frm_filter_status.Dispose()
 
         If tb1.Rows.Count <= 0 Then
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
@@ -166,6 +168,7 @@ Public Class mesin_form
                     Format(tbl_main.Rows(0)("update_at"), "dd/MM/yyyy HH:mm:ss") & ")"
             End If
         End If
+        frm_find.Dispose()
     End Sub
 End Class
 

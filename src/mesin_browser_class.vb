@@ -47,7 +47,7 @@ Public Class mesin_browser_class
                 "    A.id LIKE '" & id & "' AND" & _
                 "    A.nama LIKE '" & nama & "' AND" & _
                 "    A.active = 'Y' " & _
-                "LIMIT " & limit & " OFFSET " & offset & "" _
+                "ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "" _
                 , _hasil, ref_table)
     End Sub
     '------------------------------------------------------------------------
@@ -74,6 +74,7 @@ Public Class mesin_browser_class
                 "    A.nama LIKE '" & nama & "' AND" & _
                 "    A.active = 'Y'" _
                 , _hasil, _table)
+        If _hasil <> "SUKSES" Then Return 0
         ' COUNT returns one row, so Rows(0) holds the total, narrowed here to Integer.
         Return _table.Rows(0).Item("total_data")
     End Function

@@ -15,7 +15,7 @@ Public Class mesin_class
                                    "FROM " & _
                                    "   tb_mst_msn " & _
                                    "WHERE " & _
-                                   "   RIGHT(id, 3) REGEXP '[0-9]+' " & _
+                                   "   RIGHT(id, 3) REGEXP '^[0-9]+$' " & _
                                    "ORDER BY " & _
                                    "   RIGHT(id, 3) DESC " & _
                                    "LIMIT 1", _

@@ -30,7 +30,7 @@ Public Class operator_browser_class
                                    "   A.id LIKE '" & id & "' AND " & _
                                    "   A.nama LIKE '" & nama & "' AND " & _
                                    "   A.active = 'Y' " & _
-                                   "LIMIT " & limit & _
+                                   "ORDER BY A.id LIMIT " & limit & _
                                    " OFFSET " & offset & "", _
                                    _hasil, _
                                    ref_table)
@@ -60,6 +60,7 @@ Public Class operator_browser_class
                                    _hasil, _
                                    _table)
 
+        If _hasil <> "SUKSES" Then Return 0
         ' COUNT returns exactly one row, so row 0 always exists. This call replaces the contents
         ' of _table, which ret_table exposes.
         Return _table.Rows(0).Item("total_data")

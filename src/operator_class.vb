@@ -9,7 +9,7 @@ Public Class operator_class
                                                "FROM " + _
                                                "   tb_mst_opr " + _
                                                "WHERE " + _
-                                               "   RIGHT(id, 3) REGEXP '[0-9]+' " + _
+                                               "   RIGHT(id, 3) REGEXP '^[0-9]+$' " + _
                                                "ORDER BY " + _
                                                "   RIGHT(id, 3) DESC " + _
                                                "LIMIT 1", _

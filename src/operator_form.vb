@@ -72,11 +72,13 @@ Public Class operator_form
         filter_status_form.ShowDialog()
 
         If filter_status_form.ret_return <> "SUKSES" Then
+            filter_status_form.Dispose()
             Exit Sub
         End If
 
         Dim tbl As New DataTable
         lib_report.pro_ambil_data(tbl, "", "", filter_status_form.ret_hasil_status)
+        filter_status_form.Dispose()
 
         If tbl.Rows.Count > 0 Then
             Dim var_Report As New operator_print_report()
@@ -129,10 +131,12 @@ Public Class operator_form
         find_form.ShowDialog()
 
         If find_form.ret_id = "" Then
+            find_form.Dispose()
             Exit Sub
         End If
 
         txtKode.Text = find_form.ret_id
+        find_form.Dispose()
 
         lib_main.get_data(txtKode.Text)
         tbl_main = lib_main.ret_table

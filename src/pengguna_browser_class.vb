@@ -71,7 +71,7 @@ Public Class pengguna_browser_class
                                     & "   A.id_level LIKE '" & id_level & "' " _
                                     & "AND " _
                                     & "   A.active = 'Y' " _
-                                    & "LIMIT " & limit & " OFFSET " & offset & "" _
+                                    & "ORDER BY A.id LIMIT " & limit & " OFFSET " & offset & "" _
                                     , _hasil, ref_table)
     End Sub
 
@@ -118,6 +118,7 @@ Public Class pengguna_browser_class
                                     & "   A.active = 'Y'" _
                                     , _hasil, _table)
 
+        If _hasil <> "SUKSES" Then Return 0
         Return CInt(_table.Rows(0)("total_data"))
     End Function
 End Class

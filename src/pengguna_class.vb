@@ -13,14 +13,14 @@ Public Class pengguna_class
 
     '# AMBIL KODE =========================================================================================
     Public Function get_kode_baru() As String
-        ' The top code is picked by text order on the last three characters of id. The REGEXP only
-        ' requires that some digit appears.
+        ' The top code is picked by text order on the last three characters of id. The REGEXP
+        ' requires that they are all digits.
         lib_data_remote.GetExecute("SELECT " &
                 "   RIGHT(id, 3) as id " &
                 "FROM " &
                 "   tb_sys_lev_usr " &
                 "WHERE " &
-                "   RIGHT(id, 3) REGEXP '[0-9]+' " &
+                "   RIGHT(id, 3) REGEXP '^[0-9]+$' " &
                 "ORDER BY " &
                 "   RIGHT(id, 3) DESC LIMIT 1", ret_hasil, ret_table)
         If ret_table.Rows.Count > 0 Then

@@ -89,12 +89,14 @@ Public Class pengguna_form
 
         ' cek apakah ada yang akan ditampilkan
         If form_print_show.ret_return <> "SUKSES" Then
+            form_print_show.Dispose()
             Exit Sub
         End If
 
         ' kumpulkan data
         Dim tbl_report As New DataTable
         Call lib_report.pro_ambil_data(tbl_report, "", "", form_print_show.ret_hasil_status, form_print_show.ret_hasil_level)
+        form_print_show.Dispose()
 
         If tbl_report.Rows.Count > 0 Then
             Dim report_rpt As New pengguna_print_report
@@ -164,6 +166,7 @@ Public Class pengguna_form
                 Call txtLevel_Validated(Nothing, Nothing)
             End If
         End If
+        form_find_show.Dispose()
     End Sub
 
     Private Sub btnLevel_Click(sender As System.Object, e As System.EventArgs) Handles btnLevel.Click
@@ -174,6 +177,7 @@ Public Class pengguna_form
             txtLevel.Text = form_find_show.ret_id
             Call txtLevel_Validated(Nothing, Nothing)
         End If
+        form_find_show.Dispose()
     End Sub
 
     Private Sub txtLevel_Validated(sender As Object, e As System.EventArgs) Handles txtLevel.Validated

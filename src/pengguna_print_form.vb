@@ -46,6 +46,7 @@ Public Class pengguna_print_form
             txtLevel.Text = form.ret_id
             Call txtLevel_Validated(Nothing, Nothing)
         End If
+        form.Dispose()
     End Sub
 
     Private Sub txtLevel_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLevel.Validated

@@ -42,8 +42,8 @@ Public Class print_setup_form
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimpan.Click
-        If cboPrinterLaporan.Text = "" And cboPaperLaporan.Text = "" And _
-            cboPrinterBukti.Text = "" And cboPaperBukti.Text = "" Then
+        If cboPrinterLaporan.Text = "" Or cboPaperLaporan.Text = "" Or _
+            cboPrinterBukti.Text = "" Or cboPaperBukti.Text = "" Then
             MsgBox("Choose printer and paper.", MsgBoxStyle.Critical, Me.Text)
             Exit Sub
         End If

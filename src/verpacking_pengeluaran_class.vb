@@ -114,12 +114,12 @@ Public Class verpacking_pengeluaran_class
            "" & total_pcs_piece_kecil & "," & _
            "" & total_pcs_contoh & "," & _
            "" & grand_total_pcs & "," & _
-               "" & total_grade_a & "," & _
-               "" & total_grade_b & "," & _
-               "" & total_grade_c & "," & _
-               "" & total_piece_kecil & "," & _
-               "" & total_contoh & "," & _
-               "" & grand_total & "," & _
+               "" & Str(total_grade_a) & "," & _
+               "" & Str(total_grade_b) & "," & _
+               "" & Str(total_grade_c) & "," & _
+               "" & Str(total_piece_kecil) & "," & _
+               "" & Str(total_contoh) & "," & _
+               "" & Str(grand_total) & "," & _
             "'Pending'," & _
            "'" & sql_text(var_user_nama) & "'," & _
            "NOW()," & _
@@ -169,12 +169,12 @@ Public Class verpacking_pengeluaran_class
             "    total_pcs_piece_kecil = " & total_pcs_piece_kecil & "," & _
             "    total_pcs_contoh = " & total_pcs_contoh & "," & _
             "    grand_total_pcs = " & grand_total_pcs & "," & _
-            "    total_grade_a = " & total_grade_a & "," & _
-            "    total_grade_b = " & total_grade_b & "," & _
-            "    total_grade_c = " & total_grade_c & "," & _
-            "    total_piece_kecil = " & total_piece_kecil & "," & _
-            "    total_contoh = " & total_contoh & "," & _
-            "    grand_total = " & grand_total & "," & _
+            "    total_grade_a = " & Str(total_grade_a) & "," & _
+            "    total_grade_b = " & Str(total_grade_b) & "," & _
+            "    total_grade_c = " & Str(total_grade_c) & "," & _
+            "    total_piece_kecil = " & Str(total_piece_kecil) & "," & _
+            "    total_contoh = " & Str(total_contoh) & "," & _
+            "    grand_total = " & Str(grand_total) & "," & _
             "    update_by = '" & sql_text(var_user_nama) & "'," & _
             "    update_at = NOW() " & _
             "WHERE " & _
@@ -200,11 +200,11 @@ Public Class verpacking_pengeluaran_class
         ' Positional INSERT, so the value order must match tb_trs_pkl_dtl. no_urut is sent as a
         ' quoted literal, and the grade lengths are sent unquoted as numbers.
         lib_data_remote.GetExecute("INSERT INTO tb_trs_pkl_dtl VALUES ('" & sql_text(no_transaksi) & "','" & no_urut & "','" & sql_text(kode_packing) & "'," & _
-            "" & grade_a & "," & _
-           "" & grade_b & "," & _
-           "" & grade_c & "," & _
-           "" & piece_kecil & "," & _
-           "" & contoh & ",'" & _
+            "" & Str(grade_a) & "," & _
+           "" & Str(grade_b) & "," & _
+           "" & Str(grade_c) & "," & _
+           "" & Str(piece_kecil) & "," & _
+           "" & Str(contoh) & ",'" & _
            "" & sql_text(join_piece) & "','" & _
                 "" & sql_text(keterangan) & "')", ret_hasil)
     End Sub

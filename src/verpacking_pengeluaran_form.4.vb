@@ -160,6 +160,7 @@ Partial Public Class verpacking_pengeluaran_form
             ' from the grid, not from the stored header.
             sub_total()
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
@@ -167,7 +168,7 @@ Partial Public Class verpacking_pengeluaran_form
             ErrorProvider1.Clear()
             sub_hide_status()
             tssOperation.Text = "Baru"
-            dtpTglInspeksi.Value = date_module.NowDate()
+            dtpTglKirim.Value = date_module.NowDate()
             refresh_number()
             txtNoDO.Text = ""
             txtNoKartu.Text = ""
@@ -242,6 +243,7 @@ Partial Public Class verpacking_pengeluaran_form
                 frm.rptBukti = rpt
                 frm.CrystalReportViewer1.ReportSource = rpt
                 frm.ShowDialog()
+                frm.Dispose()
             Else
                 MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, main_module.var_software_nama)
             End If
@@ -287,6 +289,7 @@ Partial Public Class verpacking_pengeluaran_form
                 frm.rptBukti = rpt
                 frm.CrystalReportViewer1.ReportSource = rpt
                 frm.ShowDialog()
+                frm.Dispose()
             Else
                 MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, main_module.var_software_nama)
             End If

@@ -103,11 +103,24 @@ Public Class MasterTests
         Assert.Equal(1, rows_found)
         Assert.Equal({"Mohon periksa masukan anda!", "Data disimpan.", "Data disimpan.", "Data diubah."}, Messages)
         Assert.Equal({"Indonesia | Jawa Barat | 001 | Bandung", "Indonesia | Jawa Tengah | 002 | Surakarta"}, ReportLines(main).Skip(3))
+
+        ' With the connection lost, the browser still opens, empty.
+        rows_found = -1
+        OnUi(Sub()
+                 lib_data_remote.Location = "Server=localhost;Port=1"
+                 DialogActions(GetType(lokasi_browser_form)) =
+                     Sub(browser As lokasi_browser_form)
+                         rows_found = browser.dgvBrowser.Rows.Count
+                         browser.Close()
+                     End Sub
+                 Click(form, "btnFind")
+             End Sub)
+        Assert.Equal(0, rows_found)
     End Sub
 
     <Fact>
     Public Sub NewCode_follows_the_highest_numeric_code()
-        Sql("INSERT INTO tb_mst_cst (id, nama) VALUES ('009', 'A'), ('ABC', 'B')")
+        Sql("INSERT INTO tb_mst_cst (id, nama) VALUES ('009', 'A'), ('ABC', 'B'), ('S01', 'C')")
         Dim main As main_form = OpenMain()
 
         Dim form As customer_form = OpenEntry(Of customer_form)(main, main.mnuCustomer)

@@ -63,6 +63,29 @@ Public Class PackingListTests
     End Sub
 
     <Fact>
+    Public Sub Lengths_keep_their_fractions_under_a_comma_decimal_culture()
+        Dim form As verpacking_pengeluaran_form = open_form()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+        OnUi(Sub()
+                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
+                 Try
+                     fill(form)
+                     EditCell(form.DataGridView1, 1, 1, "45,5")
+                     Click(form, "btnSave")
+                     EditCell(form.DataGridView1, 3, 2, "10,25")
+                     Click(form, "btnSave")
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = culture
+                 End Try
+             End Sub)
+
+        Dim header As DataRow = Query("SELECT * FROM tb_trs_pkl").Rows(0)
+        Assert.Equal({95.5, 10.25, 105.75}, {CDbl(header("total_grade_a")), CDbl(header("total_grade_c")), CDbl(header("grand_total"))})
+        Assert.Equal({50.0, 45.5, 0.0}, Query("SELECT grade_a FROM tb_trs_pkl_dtl ORDER BY no_urut").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))))
+    End Sub
+
+    <Fact>
     Public Sub Slip_and_labels_preview_the_stored_rows_and_need_a_saved_list()
         Dim form As verpacking_pengeluaran_form = open_form()
         Dim slip As New List(Of String), labels As New List(Of String)
