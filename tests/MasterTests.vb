@@ -1,4 +1,4 @@
-''' <summary>Jobs 5 to 9: customer, defect, machine, operator, location.</summary>
+''' <summary>Customer, defect, machine, operator, location.</summary>
 Public Class MasterTests
 
     Public Sub New()

@@ -1,4 +1,4 @@
-''' <summary>Job 15: packing lists out.</summary>
+''' <summary>Packing lists out.</summary>
 Public Class PackingListTests
 
     Public Sub New()

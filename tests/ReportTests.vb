@@ -1,4 +1,4 @@
-''' <summary>Jobs 16 to 18: receipts per month, the shipment list and the shipment analysis.</summary>
+''' <summary>Receipts per month, the shipment list and the shipment analysis.</summary>
 Public Class ReportTests
 
     Public Sub New()

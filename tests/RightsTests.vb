@@ -1,4 +1,4 @@
-''' <summary>Jobs 10 to 14: levels with branch and module rights, users, transaction codes.</summary>
+''' <summary>Levels with branch and module rights, users, transaction codes.</summary>
 Public Class RightsTests
 
     Public Sub New()

@@ -1,4 +1,4 @@
-''' <summary>Jobs 1 to 4: sign-in, the main window, change password, print setup.</summary>
+''' <summary>Sign-in, the main window, change password, print setup.</summary>
 Public Class SystemTests
 
     Public Sub New()
