@@ -47,7 +47,11 @@ Partial Public Class verpacking_pengeluaran_form
     Private lib_bukti As New packing_list_bukti_class
     Private lib_barcode As New packing_list_barcode_class
     Private tbl_main As New DataTable
+    'total record yang tampil di tabel
     Private total_record As Integer = 149
+    '###########################################################
+    'variabel untuk menampung akumulasi pada datagrid
+    '1. total roll
     ''' <summary>
     ''' Every count and length total starts at zero for each new form instance.
     ''' </summary>
@@ -62,6 +66,8 @@ Partial Public Class verpacking_pengeluaran_form
     ''' rolls give 15.
     ''' </summary>
     Private grand_total_roll As Integer = 0
+
+    '2. total pcs
     Private total_pcs_grade_a As Integer = 0
     Private total_pcs_grade_b As Integer = 0
     Private total_pcs_grade_c As Integer = 0
@@ -72,6 +78,8 @@ Partial Public Class verpacking_pengeluaran_form
     ''' grand_total_pcs.
     ''' </summary>
     Private grand_total_pcs As Integer = 0
+
+    '3. total meter
     ''' <summary>
     ''' Lengths are Double so they can carry fractions, for example 45.5 and 30.25 summing to 75.75,
     ''' while roll and piece counts above stay whole Integers.
@@ -82,6 +90,7 @@ Partial Public Class verpacking_pengeluaran_form
     Private total_piece_kecil As Object = 0
     Private total_contoh As Double = 0
     Private grand_total As Double = 0
+    '#############################################################
 
     ''' <summary>
     ''' InitializeComponent creates every control declared above; until it runs those fields are

@@ -4,16 +4,6 @@ Imports System.Drawing.Printing
 Partial Public Class verpacking_pengeluaran_form
     Inherits System.Windows.Forms.Form
 
-    'total record yang tampil di tabel
-    '###########################################################
-    'variabel untuk menampung akumulasi pada datagrid
-    '1. total roll
-
-    '2. total pcs
-
-    '3. total meter
-    '#############################################################
-
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim no_detail As String
         Dim i As Integer

@@ -5,10 +5,6 @@ Imports MDIWindowManager
 Partial Public Class verpacking_pengeluaran_form
     Inherits System.Windows.Forms.Form
 
-#Region "Deklarasi Total"
-
-#End Region
-
 #Region "Sub"
     Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
 
