@@ -19,38 +19,37 @@ Public Class verpacking_pengeluaran_class
     ''' </summary>
     Public Function get_new_id(ByVal tanggal As Date) As String
         Dim tb As DataTable
-        Dim bln_romawi As String = "A"
+        Dim bln_huruf As String = "A"
         Dim no_trans As String
         Dim Tahun As String
-        Dim bat As String
 
         ' Maps the month to a single letter from A to L. Case Else covers December, so it always
         ' gets "L".
         Select Case tanggal.Date.Month
             Case 1
-                bln_romawi = "A"
+                bln_huruf = "A"
             Case 2
-                bln_romawi = "B"
+                bln_huruf = "B"
             Case 3
-                bln_romawi = "C"
+                bln_huruf = "C"
             Case 4
-                bln_romawi = "D"
+                bln_huruf = "D"
             Case 5
-                bln_romawi = "E"
+                bln_huruf = "E"
             Case 6
-                bln_romawi = "F"
+                bln_huruf = "F"
             Case 7
-                bln_romawi = "G"
+                bln_huruf = "G"
             Case 8
-                bln_romawi = "H"
+                bln_huruf = "H"
             Case 9
-                bln_romawi = "I"
+                bln_huruf = "I"
             Case 10
-                bln_romawi = "J"
+                bln_huruf = "J"
             Case 11
-                bln_romawi = "K"
+                bln_huruf = "K"
             Case Else
-                bln_romawi = "L"
+                bln_huruf = "L"
         End Select
 
         ' Two-digit year, e.g. 2024 gives "24", so a March date yields "00042/C/24".
@@ -70,9 +69,7 @@ Public Class verpacking_pengeluaran_class
         ' next is "00042". With no rows for the year, "00001" is kept.
         If tb.Rows.Count > 0 Then no_trans = Right("00000" & (CType(tb.Rows(0).Item(0), Integer) + 1), 5)
 
-        bat = no_trans & "/" & bln_romawi & "/" & Tahun
-
-        Return bat
+        Return no_trans & "/" & bln_huruf & "/" & Tahun
     End Function
 
     Public Sub pro_save_header(ByVal no_transaksi As String, ByVal tgl_transaksi As Date, ByVal no_do As String, _

@@ -48,7 +48,7 @@ Partial Public Class verpacking_pengeluaran_form
     End If
   End Sub
 
-  Private Sub dtpTglKirim_cboKodeTransaksi_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpTglKirim.ValueChanged
+  Private Sub dtpTglKirim_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpTglKirim.ValueChanged
     refresh_number()
   End Sub
 

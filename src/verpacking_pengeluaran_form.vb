@@ -87,7 +87,7 @@ Partial Public Class verpacking_pengeluaran_form
     Private total_grade_a As Double = 0
     Private total_grade_b As Double = 0
     Private total_grade_c As Double = 0
-    Private total_piece_kecil As Object = 0
+    Private total_piece_kecil As Double = 0
     Private total_contoh As Double = 0
     Private grand_total As Double = 0
     '#############################################################
