@@ -19,20 +19,19 @@ Public Class analisa_pengiriman_produksi_form
         lib_main.get_data(txtNoKirim.Text, dtpTglKirim1.Value, dtpTglKirim2.Value, txtNoDO.Text, txtBuyer.Text, txtNoLot.Text, _
                           txtMotif.Text, txtDesign.Text, txtKombinasi.Text, txtStamping.Text, txtPieceLength.Text, cboJenisOrder.Text)
 
-        Dim dtReport As New DataTable
-        dtReport = lib_main.ret_table
+        Dim dtReport As DataTable = lib_main.ret_table
         Dim creport As New analisa_pengiriman_produksi_report
 
         creport.SetDataSource(dtReport)
         creport.Refresh()
 
         Dim PS As New System.Drawing.Printing.PrinterSettings
-        Dim pk As New System.Drawing.Printing.PaperSize
+        Dim paper As New System.Drawing.Printing.PaperSize
 
         PS.PrinterName = var_printer_laporan
         For I As Integer = 0 To PS.PaperSizes.Count - 1
             If PS.PaperSizes(I).PaperName = var_paper_laporan Then
-                pk = PS.PaperSizes(I)
+                paper = PS.PaperSizes(I)
                 Exit For
             End If
         Next I
@@ -43,9 +42,9 @@ Public Class analisa_pengiriman_produksi_form
 
         creport.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape
         creport.PrintOptions.PrinterName = var_printer_laporan
-        ' If no paper name matched, pk is still the PaperSize created above, so the report gets
+        ' If no paper name matched, paper is still the PaperSize created above, so the report gets
         ' that object's RawKind.
-        creport.PrintOptions.PaperSize = CType(pk.RawKind, CrystalDecisions.Shared.PaperSize)
+        creport.PrintOptions.PaperSize = CType(paper.RawKind, CrystalDecisions.Shared.PaperSize)
 
         Dim this_report As New report_form
         this_report.Text = Me.Text

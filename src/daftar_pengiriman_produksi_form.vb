@@ -22,9 +22,9 @@ Public Class daftar_pengiriman_produksi_form
 
         Dim MyReportDocument As daftar_pengiriman_report
         Dim rfrm As report_form
-        Dim mytable As New DataTable
-        Dim PrinterSize As Printing.PaperSize
-        Dim PrinterCopy As Printing.PrinterSettings
+        Dim mytable As DataTable
+        Dim PaperSize As Printing.PaperSize
+        Dim PrinterSettings As Printing.PrinterSettings
         Dim i As Integer
 
         ' ret_table is read only after get_data has run with the current filters.
@@ -33,14 +33,14 @@ Public Class daftar_pengiriman_produksi_form
         MyReportDocument.SetDataSource(mytable)
         MyReportDocument.Refresh()
 
-        PrinterCopy = New Printing.PrinterSettings
-        PrinterSize = New Printing.PaperSize
-        PrinterCopy.PrinterName = var_printer_laporan
+        PrinterSettings = New Printing.PrinterSettings
+        PaperSize = New Printing.PaperSize
+        PrinterSettings.PrinterName = var_printer_laporan
         ' The first printer paper whose name equals var_paper_laporan wins; with no match,
-        ' PrinterSize stays the blank PaperSize made above.
-        For i = 0 To PrinterCopy.PaperSizes.Count - 1
-            If PrinterCopy.PaperSizes.Item(i).PaperName = var_paper_laporan Then
-                PrinterSize = PrinterCopy.PaperSizes.Item(i)
+        ' PaperSize stays the blank PaperSize made above.
+        For i = 0 To PrinterSettings.PaperSizes.Count - 1
+            If PrinterSettings.PaperSizes.Item(i).PaperName = var_paper_laporan Then
+                PaperSize = PrinterSettings.PaperSizes.Item(i)
                 Exit For
             End If
         Next
@@ -50,7 +50,7 @@ Public Class daftar_pengiriman_produksi_form
         MyReportDocument.SetParameterValue(1, "Tanggal dari : " & Format(dtpTglKirim1.Value, "dd/MM/yyyy") & " s/d " & Format(dtpTglKirim2.Value, "dd/MM/yyyy"))
         MyReportDocument.PrintOptions.PaperOrientation = PaperOrientation.Landscape
         MyReportDocument.PrintOptions.PrinterName = var_printer_laporan
-        MyReportDocument.PrintOptions.PaperSize = PrinterSize.RawKind
+        MyReportDocument.PrintOptions.PaperSize = PaperSize.RawKind
 
 
         rfrm = New report_form

@@ -8,7 +8,7 @@ Public Class verpacking_penerimaan_form
 
     Private Sub dgvPenerimaan_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPenerimaan.CellEndEdit
         If e.ColumnIndex >= 1 And e.ColumnIndex <= 4 Then
-            Dim v_dyeing, v_printing, v_knitting, v_mak, v_total As Double
+            Dim v_dyeing, v_printing, v_knitting, v_makloon, v_total As Double
 
             Try
                 Dim v_hitung As Double
@@ -25,12 +25,12 @@ Public Class verpacking_penerimaan_form
             End Try
 
             v_dyeing = dgvPenerimaan.Rows(e.RowIndex).Cells(1).Value
-            v_mak = dgvPenerimaan.Rows(e.RowIndex).Cells(2).Value
-            v_printing = dgvPenerimaan.Rows(e.RowIndex).Cells(3).Value
-            v_knitting = dgvPenerimaan.Rows(e.RowIndex).Cells(4).Value
+            v_printing = dgvPenerimaan.Rows(e.RowIndex).Cells(2).Value
+            v_knitting = dgvPenerimaan.Rows(e.RowIndex).Cells(3).Value
+            v_makloon = dgvPenerimaan.Rows(e.RowIndex).Cells(4).Value
 
             ' The row total is the sum of columns 1 to 4, e.g. 10 + 2.5 + 0 + 7.25 = 19.75.
-            v_total = v_dyeing + v_mak + v_printing + v_knitting
+            v_total = v_dyeing + v_printing + v_knitting + v_makloon
             dgvPenerimaan.Rows(e.RowIndex).Cells(5).Value = FormatNumber(v_total, 2, True, True, True)
 
             total_grid()
@@ -42,7 +42,7 @@ Public Class verpacking_penerimaan_form
         Dim v_dyeing As Double = 0
         Dim v_printing As Double = 0
         Dim v_knitting As Double = 0
-        Dim v_mak As Double = 0
+        Dim v_makloon As Double = 0
         Dim v_grandtotal As Double = 0
 
         ' Cells hold grouped strings, so each is ungrouped before it is added.
@@ -50,14 +50,14 @@ Public Class verpacking_penerimaan_form
             v_dyeing += FormatNumber(dgvPenerimaan.Rows(i).Cells(1).Value, 2, TriState.False, TriState.False, TriState.False)
             v_printing += FormatNumber(dgvPenerimaan.Rows(i).Cells(2).Value, 2, TriState.False, TriState.False, TriState.False)
             v_knitting += FormatNumber(dgvPenerimaan.Rows(i).Cells(3).Value, 2, TriState.False, TriState.False, TriState.False)
-            v_mak += FormatNumber(dgvPenerimaan.Rows(i).Cells(4).Value, 2, TriState.False, TriState.False, TriState.False)
+            v_makloon += FormatNumber(dgvPenerimaan.Rows(i).Cells(4).Value, 2, TriState.False, TriState.False, TriState.False)
             v_grandtotal += FormatNumber(dgvPenerimaan.Rows(i).Cells(5).Value, 2, TriState.False, TriState.False, TriState.False)
         Next
 
         lblTotalDyeing.Text = FormatNumber(v_dyeing, 2, True, True, True)
         lblTotalPrinting.Text = FormatNumber(v_printing, 2, True, True, True)
         lblTotalKnitting.Text = FormatNumber(v_knitting, 2, True, True, True)
-        lblTotalMakloon.Text = FormatNumber(v_mak, 2, True, True, True)
+        lblTotalMakloon.Text = FormatNumber(v_makloon, 2, True, True, True)
         lblGrandTotal.Text = FormatNumber(v_grandtotal, 2, True, True, True)
     End Sub
 
@@ -90,8 +90,7 @@ Public Class verpacking_penerimaan_form
 
         lib_main.get_data(dtpBulan.Value.Year, dtpBulan.Value.Month)
 
-        Dim v_table As New DataTable
-        v_table = lib_main.ret_table
+        Dim v_table As DataTable = lib_main.ret_table
 
         Dim j As Integer
         ' Table row j lands on day j + 1, so rows must come in day order with no more rows than
