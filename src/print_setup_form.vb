@@ -3,10 +3,10 @@ Public Class print_setup_form
     Private lib_printer As New print_setup_class
 
     Private Sub PrintSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim no As Object
-        For Each no In System.Drawing.Printing.PrinterSettings.InstalledPrinters
-            cboPrinterLaporan.Items.Add(no)
-            cboPrinterBukti.Items.Add(no)
+        Dim printer_name As Object
+        For Each printer_name In System.Drawing.Printing.PrinterSettings.InstalledPrinters
+            cboPrinterLaporan.Items.Add(printer_name)
+            cboPrinterBukti.Items.Add(printer_name)
         Next
 
         If cboPrinterLaporan.Items.Count > 0 Then cboPrinterLaporan.Text = var_printer_laporan
@@ -15,13 +15,11 @@ Public Class print_setup_form
 
     Private Sub cboPrinterLaporan_SelectedIndexChanged(ByVal sender As Object, _
         ByVal e As System.EventArgs) Handles cboPrinterLaporan.SelectedIndexChanged
-        Dim loop_kes As Integer
         Dim j As Integer
 
         obj_printer.PrinterName = cboPrinterLaporan.Text
         cboPaperLaporan.Items.Clear()
-        loop_kes = obj_printer.PaperSizes.Count - 1
-        For j = 0 To loop_kes Step 1
+        For j = 0 To obj_printer.PaperSizes.Count - 1
             cboPaperLaporan.Items.Add(obj_printer.PaperSizes.Item(j).PaperName)
         Next
         If cboPaperLaporan.Items.Count > 0 Then cboPaperLaporan.Text = var_paper_laporan
@@ -29,19 +27,17 @@ Public Class print_setup_form
 
     Private Sub cboPrinterBukti_SelectedIndexChanged(ByVal sender As Object, _
         ByVal e As System.EventArgs) Handles cboPrinterBukti.SelectedIndexChanged
-        Dim loop_kes As Integer
         Dim j As Integer
 
         obj_printer.PrinterName = cboPrinterBukti.Text
         cboPaperBukti.Items.Clear()
-        loop_kes = obj_printer.PaperSizes.Count - 1
-        For j = 0 To loop_kes Step 1
+        For j = 0 To obj_printer.PaperSizes.Count - 1
             cboPaperBukti.Items.Add(obj_printer.PaperSizes.Item(j).PaperName)
         Next
         If cboPaperBukti.Items.Count > 0 Then cboPaperBukti.Text = var_paper_bukti
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimpan.Click
+    Private Sub btnSimpan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimpan.Click
         If cboPrinterLaporan.Text = "" Or cboPaperLaporan.Text = "" Or _
             cboPrinterBukti.Text = "" Or cboPaperBukti.Text = "" Then
             MsgBox("Choose printer and paper.", MsgBoxStyle.Critical, Me.Text)
