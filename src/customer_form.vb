@@ -79,22 +79,22 @@ Public Class customer_form
 
         Dim i_paper As Integer
 
-        Dim frm_kirim_status As New filter_status_form
+        Dim frm_filter_status As New filter_status_form
 
 
         ' konfirmasi tampilan
-        frm_kirim_status.ShowDialog()
+        frm_filter_status.ShowDialog()
 
         ' Any result other than "SUKSES" is treated as cancelled.
-        If frm_kirim_status.ret_return <> "SUKSES" Then
-            frm_kirim_status.Dispose()
+        If frm_filter_status.ret_return <> "SUKSES" Then
+            frm_filter_status.Dispose()
             Exit Sub
         End If
 
         tbl_data = New DataTable
         ' Empty id and name select every customer, so only the status narrows the list.
-        lib_report.pro_ambil_data(tbl_data, "", "", frm_kirim_status.ret_hasil_status)
-        frm_kirim_status.Dispose()
+        lib_report.pro_ambil_data(tbl_data, "", "", frm_filter_status.ret_hasil_status)
+        frm_filter_status.Dispose()
 
         If tbl_data.Rows.Count <= 0 Then
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)

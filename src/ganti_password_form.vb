@@ -25,7 +25,7 @@ Public Class ganti_password_form
 
         ' Saves under the signed-in user's name only once both entries are non-empty and
         ' identical.
-        lib_main.set_simpan(CStr(var_user_nama), txtPassword1.Text)
+        lib_main.set_simpan(var_user_nama, txtPassword1.Text)
         Me.Close()
     End Sub
 

@@ -132,14 +132,14 @@ Public Class kode_transaksi_form
         'refresh
         btnRefresh_Click(Nothing, Nothing)
 
-        Dim tf_form As New kode_transaksi_browser_form
-        tf_form.ShowDialog()
-        If tf_form.ret_id = "" Then
-            tf_form.Dispose()
+        Dim find_form As New kode_transaksi_browser_form
+        find_form.ShowDialog()
+        If find_form.ret_id = "" Then
+            find_form.Dispose()
             Exit Sub
         End If
-        txtKode.Text = tf_form.ret_id
-        tf_form.Dispose()
+        txtKode.Text = find_form.ret_id
+        find_form.Dispose()
 
         lib_main.get_data(txtKode.Text)
         ' tbl_main is shared with the group lookup, which overwrites it. Every code field must be
@@ -160,13 +160,13 @@ Public Class kode_transaksi_form
     End Sub
 
     Private Sub btnGroupTransaksi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGroupTransaksi.Click
-        Dim tf_form As New group_transaksi_browser_form
-        tf_form.ShowDialog()
-        If tf_form.ret_id <> "" Then
-            txtGroupTransaksi.Text = tf_form.ret_id
+        Dim find_form As New group_transaksi_browser_form
+        find_form.ShowDialog()
+        If find_form.ret_id <> "" Then
+            txtGroupTransaksi.Text = find_form.ret_id
             txtGroupTransaksi_Validated(Nothing, Nothing)
         End If
-        tf_form.Dispose()
+        find_form.Dispose()
     End Sub
 
     Private Sub txtGroupTransaksi_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGroupTransaksi.Validated

@@ -31,13 +31,13 @@ Public Class level_form
         If ada_error = True Then
             MsgBox("Mohon periksa masukan anda!", MsgBoxStyle.Critical, var_software_nama)
         Else
-            Dim apa As Boolean
+            Dim hsl_cek As Boolean
 
             ' The status label text doubles as the mode flag: "Baru" means a new level, "Ubah"
             ' means an existing one was loaded. Save and both permission buttons compare against
             ' these exact strings.
-            apa = (tssOperation.Text = "Baru")
-            If apa = True Then
+            hsl_cek = (tssOperation.Text = "Baru")
+            If hsl_cek = True Then
                 ' The code is fetched again at save time, so the code shown after a refresh may
                 ' differ from the one actually stored.
                 txtKode.Text = lib_main.get_kode_baru()
@@ -46,8 +46,8 @@ Public Class level_form
             Else
                 ' An edit is saved only if the code still exists. Otherwise nothing is written and
                 ' no message is shown, but the form is still reset below.
-                apa = lib_main.cek_data(txtKode.Text)
-                If apa = True Then
+                hsl_cek = lib_main.cek_data(txtKode.Text)
+                If hsl_cek = True Then
                     Call lib_main.set_ubah(txtKode.Text, txtNama.Text, lib_reform.SetBooleanToYN(chkAktivasi.Checked))
                     MsgBox("Data diubah.", MsgBoxStyle.Information, var_software_nama)
                 End If

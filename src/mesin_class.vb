@@ -23,7 +23,7 @@ Public Class mesin_class
                                    ret_table)
         If ret_table.Rows.Count > 0 Then
             Try
-                get_kode_baru = Right("000" & CType((CType(ret_table.Rows(0)(0), Integer) + 1), String), 3)
+                get_kode_baru = Right("000" & (CType(ret_table.Rows(0)(0), Integer) + 1), 3)
             Catch ex As Exception
                 get_kode_baru = "001"
             End Try

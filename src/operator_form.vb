@@ -81,38 +81,36 @@ Public Class operator_form
         filter_status_form.Dispose()
 
         If tbl.Rows.Count > 0 Then
-            Dim var_Report As New operator_print_report()
-            var_Report.SetDataSource(tbl)
-            var_Report.Refresh()
+            Dim rpt As New operator_print_report()
+            rpt.SetDataSource(tbl)
+            rpt.Refresh()
 
-            Dim bs_PrinterSettings As System.Drawing.Printing.PrinterSettings
-            bs_PrinterSettings = New System.Drawing.Printing.PrinterSettings
+            Dim printer_setting As System.Drawing.Printing.PrinterSettings
+            printer_setting = New System.Drawing.Printing.PrinterSettings
 
-            Dim ukertes As System.Drawing.Printing.PaperSize
-            ukertes = New System.Drawing.Printing.PaperSize()
+            Dim kertas As System.Drawing.Printing.PaperSize
+            kertas = New System.Drawing.Printing.PaperSize()
 
-            bs_PrinterSettings.PrinterName = var_printer_laporan
+            printer_setting.PrinterName = var_printer_laporan
 
-            Dim ukuran_kertas As String
             Dim nomer As Integer
 
-            For nomer = 0 To bs_PrinterSettings.PaperSizes.Count - 1
-                ukuran_kertas = bs_PrinterSettings.PaperSizes(nomer).PaperName
-                If ukuran_kertas = var_paper_laporan Then
-                    ukertes = bs_PrinterSettings.PaperSizes(nomer)
+            For nomer = 0 To printer_setting.PaperSizes.Count - 1
+                If printer_setting.PaperSizes(nomer).PaperName = var_paper_laporan Then
+                    kertas = printer_setting.PaperSizes(nomer)
                     Exit For
                 End If
             Next
 
-            var_Report.SetParameterValue(0, var_company_nama)
-            var_Report.SetParameterValue(1, var_user_nama & " | " & var_user_level_nama)
-            var_Report.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
-            var_Report.PrintOptions.PrinterName = var_printer_laporan
-            var_Report.PrintOptions.PaperSize = CType(ukertes.RawKind, CrystalDecisions.Shared.PaperSize)
+            rpt.SetParameterValue(0, var_company_nama)
+            rpt.SetParameterValue(1, var_user_nama & " | " & var_user_level_nama)
+            rpt.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
+            rpt.PrintOptions.PrinterName = var_printer_laporan
+            rpt.PrintOptions.PaperSize = CType(kertas.RawKind, CrystalDecisions.Shared.PaperSize)
 
             Dim report_form As New report_form
             report_form.Text = "Daftar " & Me.Text
-            report_form.CrystalReportViewer1.ReportSource = var_Report
+            report_form.CrystalReportViewer1.ReportSource = rpt
             report_form.MdiParent = main_form
             report_form.Show()
         Else
