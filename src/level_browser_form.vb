@@ -27,10 +27,10 @@ Public Class level_browser_form
         ReloadPage()
     End Sub
     Public Sub ReloadPage()
-        Dim dsTemp As New DataTable
-        lib_main.pro_ambil_data(dsTemp, Me.txtCari.Text, Me.txtCari.Text, limit, offset, order_by)
+        Dim dtTemp As New DataTable
+        lib_main.pro_ambil_data(dtTemp, Me.txtCari.Text, Me.txtCari.Text, limit, offset, order_by)
 
-        Me.dgvBrowser.DataSource = dsTemp
+        Me.dgvBrowser.DataSource = dtTemp
 
         PageNavigation()
         Status()
